@@ -70,7 +70,6 @@ Public Class Form1
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If rdy = False Then
             Try
-                BeepThread.Interrupt()
                 BeepThread.Abort()
                 BeepThread.Suspend()
             Catch
