@@ -185,12 +185,13 @@ Public Class Form1
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles andern.Click
         'ändern der selektierten note
         Dim durchlauf As Integer = 0
-        ListBox1.Items.Insert(ListBox1.SelectedIndex, "Herzzahl: " & h.Value & "  Dauer: " & d.Value & "  Pause: " & p.Value)
+        ListBox1.Items.Insert(ListBox1.SelectedIndex + 1, "Herzzahl: " & h.Value & "  Dauer: " & d.Value & "  Pause: " & p.Value)
         durchlauf = ListBox1.SelectedIndex
         ListBox1.Items.RemoveAt(durchlauf)
-        ' Changing the selection fires the ListBox1 handler, which reloads h, d and p from the
-        ' newly selected entry.
-        ListBox1.SelectedIndex = durchlauf - 1
+        ' Inserted below the selection, the new entry leaves SelectedIndex on the old one, on Windows
+        ' and under Mono alike. Selecting the new entry, now in that row, fires the ListBox1 handler,
+        ' which reloads h, d and p from it.
+        ListBox1.SelectedIndex = durchlauf
     End Sub
 
     ''' <summary>
@@ -318,7 +319,7 @@ Public Class Form1
 
     Private Sub SpeichernToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpeichernToolStripMenuItem.Click
         Try
-            savebpp.ShowDialog()
+            If savebpp.ShowDialog() <> DialogResult.OK Then Exit Sub
             For Each i In ListBox1.Items
                 ' Each entry text is followed by a semicolon. Loading splits on it, which works
                 ' because the entry format holds no semicolons.
@@ -343,9 +344,9 @@ Public Class Form1
 
     Private Sub LadenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LadenToolStripMenuItem.Click
         Dim text As String = ""
-        openbpp.ShowDialog()
-        ' A cancelled dialog leaves the name "*.bpp", so reading fails and lands in the catch.
+        ' A cancelled dialog lands in the catch, as a file that cannot be read does.
         Try
+            If openbpp.ShowDialog() <> DialogResult.OK Then Throw New OperationCanceledException()
             text = My.Computer.FileSystem.ReadAllText(openbpp.FileName)
         Catch
             MsgBox("Abgebrochen!")
