@@ -8,14 +8,12 @@ Imports System.Reflection
 Public Class DialogAnswers
     Public Const Cancel As String = Nothing
     Private WithEvents Timer As New Timer With {.Interval = 50}
-    Private ReadOnly answers As New Queue(Of String)
+    Private ReadOnly answers As Queue(Of String)
     Private answered As Form
     Public ReadOnly Messages As New List(Of String)
 
     Public Sub New(ParamArray fileNames As String())
-        For Each fileName In fileNames
-            answers.Enqueue(fileName)
-        Next
+        answers = New Queue(Of String)(fileNames)
         Timer.Start()
     End Sub
 
