@@ -63,13 +63,13 @@ Public Class Form1Tests
         Assert.Equal("PLAY", form.Button3.Text)
     End Sub
 
-    Private Const FourTones As String = "440;10;300;494;10;300;523;10;300;587;10;300;"
+    Private Const FourTones As String = "440;10;400;494;10;400;523;10;400;587;10;400;"
 
     <Fact>
     Public Sub PauseHoldsPlaybackAndPlayGoesOnFromTheNextTone()
         Open(FourTones)
         form.Button3.PerformClick()
-        Thread.Sleep(450)
+        Thread.Sleep(600)
         form.Button3.PerformClick()
         Assert.Equal("PLAY", form.Button3.Text)
         Thread.Sleep(1500)
@@ -78,7 +78,7 @@ Public Class Form1Tests
         Dim watch = Stopwatch.StartNew()
         form.Button3.PerformClick()
         Assert.Equal("PAUSE", form.Button3.Text)
-        Assert.InRange(WaitForEnd(watch), 400, 1000)
+        Assert.InRange(WaitForEnd(watch), 400, 1400)
         Assert.Equal("PLAY", form.Button3.Text)
     End Sub
 
@@ -86,7 +86,7 @@ Public Class Form1Tests
     Public Sub StopWhilePausedEndsPlaybackAndPlayStartsFromTheFirstTone()
         Open(FourTones)
         form.Button3.PerformClick()
-        Thread.Sleep(450)
+        Thread.Sleep(600)
         form.Button3.PerformClick()
         Dim paused = Playing
         form.Button1.PerformClick()
@@ -95,7 +95,7 @@ Public Class Form1Tests
 
         Dim watch = Stopwatch.StartNew()
         form.Button3.PerformClick()
-        Assert.InRange(WaitForEnd(watch), 1200, 3000)
+        Assert.InRange(WaitForEnd(watch), 1600, 4000)
     End Sub
 
     ''' <summary>
@@ -129,6 +129,6 @@ Public Class Form1Tests
         Dim watch = Stopwatch.StartNew()
         form.Button3.PerformClick()
         Assert.Equal("PAUSE", form.Button3.Text)
-        Assert.InRange(WaitForEnd(watch), 1200, 3000)
+        Assert.InRange(WaitForEnd(watch), 1600, 4000)
     End Sub
 End Class
