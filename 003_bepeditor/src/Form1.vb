@@ -114,9 +114,10 @@ Public Class Form1
             Exit Sub
         End If
         ToolStripStatusLabel2.Text = "*" & savebep.FileName & " wird erstellt...*"
+        My.Computer.FileSystem.WriteAllText(savebep.FileName, "", False)
         For Each i In ListBox1.Items
-            ' Append mode writes each tone as "frequency;duration;pause;" one after another, with
-            ' no line breaks.
+            ' The file starts empty, then append mode writes each tone as "frequency;duration;pause;"
+            ' one after another, with no line breaks.
             My.Computer.FileSystem.WriteAllText(savebep.FileName, Mid(i.ToString, 11, InStr(i.ToString, "  Dauer:") - 11) & ";" & Mid(i.ToString, InStr(i.ToString, "Dauer:") + 7, InStr(i.ToString, "  Pause:") - (InStr(i.ToString, "Dauer:") + 7)) & ";" & Mid(i.ToString, InStrRev(i.ToString, ":") + 2) & ";", True)
             ProgressBar.Value = fortschritt
             fortschritt += prozentzahl
@@ -320,6 +321,7 @@ Public Class Form1
     Private Sub SpeichernToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpeichernToolStripMenuItem.Click
         Try
             If savebpp.ShowDialog() <> DialogResult.OK Then Exit Sub
+            My.Computer.FileSystem.WriteAllText(savebpp.FileName, "", False)
             For Each i In ListBox1.Items
                 ' Each entry text is followed by a semicolon. Loading splits on it, which works
                 ' because the entry format holds no semicolons.
