@@ -3,10 +3,12 @@ Imports System.Reflection
 ''' <summary>
 ''' Answers the modal dialogs that the code under test opens, one answer each, in order: a Windows
 ''' Forms Timer finds the dialog in Application.OpenForms. A file name is typed into a file dialog
-''' and accepted; Cancel cancels it. A message box is accepted and its text kept in Messages.
+''' and accepted; Cancel cancels it. A message box is accepted, as Accept accepts any dialog, and
+''' its text kept in Messages.
 ''' </summary>
 Public Class DialogAnswers
     Public Const Cancel As String = Nothing
+    Public Const Accept As String = ""
     Private WithEvents Timer As New Timer With {.Interval = 50}
     Private ReadOnly answers As Queue(Of String)
     Private answered As Form
@@ -14,6 +16,9 @@ Public Class DialogAnswers
 
     Public Sub New(ParamArray fileNames As String())
         answers = New Queue(Of String)(fileNames)
+        ' Mono's file dialog opens in Desktop when the folder last used is gone, and stops on a
+        ' message when Desktop is missing too.
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         Timer.Start()
     End Sub
 
@@ -28,8 +33,9 @@ Public Class DialogAnswers
                 If fileName Is Nothing AndAlso dialog.CancelButton IsNot Nothing Then
                     CType(dialog.CancelButton, Button).PerformClick()
                 Else
-                    If fileName IsNot Nothing Then dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
-                    CType(dialog.AcceptButton, Button).PerformClick()
+                    If fileName <> "" Then dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
+                    ' Clicked after this tick, so the timer can answer a dialog that the click opens.
+                    dialog.BeginInvoke(New MethodInvoker(AddressOf CType(dialog.AcceptButton, Button).PerformClick))
                 End If
                 Exit Sub
             End If

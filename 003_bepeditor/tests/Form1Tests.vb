@@ -164,6 +164,9 @@ Public Class Form1Tests
         Dim answers As New DialogAnswers(project)
         form.SpeichernToolStripMenuItem.PerformClick()
         Assert.Equal("Herzzahl: 440  Dauer: 250  Pause: 125;Herzzahl: 494  Dauer: 500  Pause: 250;", File.ReadAllText(project))
+        answers = New DialogAnswers(project, DialogAnswers.Accept)
+        form.SpeichernToolStripMenuItem.PerformClick()
+        Assert.Equal("Herzzahl: 440  Dauer: 250  Pause: 125;Herzzahl: 494  Dauer: 500  Pause: 250;", File.ReadAllText(project))
 
         form.NeuToolStripMenuItem.PerformClick()
         Assert.Empty(Entries())
@@ -215,6 +218,9 @@ Public Class Form1Tests
         Assert.Equal("440;250;125;494;500;250;", File.ReadAllText(bep))
         Assert.Equal(100, form.ProgressBar.Value)
         Assert.Equal("*" & bep & " erfolgreich erstellt*", form.ToolStripStatusLabel2.Text)
+        answers = New DialogAnswers(bep, DialogAnswers.Accept)
+        form.Button6.PerformClick()
+        Assert.Equal("440;250;125;494;500;250;", File.ReadAllText(bep))
     End Sub
 
     <Fact>
