@@ -14,11 +14,16 @@ Public Class DialogAnswers
     Private answered As Form
     Public ReadOnly Messages As New List(Of String)
 
+    ''' <summary>
+    ''' Mono's file dialog opens in Desktop when the folder last used is gone, and stops on a
+    ''' message when Desktop is missing too.
+    ''' </summary>
+    Shared Sub New()
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
+    End Sub
+
     Public Sub New(ParamArray fileNames As String())
         answers = New Queue(Of String)(fileNames)
-        ' Mono's file dialog opens in Desktop when the folder last used is gone, and stops on a
-        ' message when Desktop is missing too.
-        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         Timer.Start()
     End Sub
 
