@@ -172,6 +172,8 @@ namespace beep_for_fun
         void Button1_Click(object sender, EventArgs e)
         {
             Button1.Enabled = false;
+            // Without a choice, picking last round's note again is a change and gets judged.
+            ComboBox1.SelectedIndex = -1;
             ComboBox1.Enabled = true;
             startbuttonani.Enabled = false;
             Microsoft.VisualBasic.VBMath.Randomize();
@@ -216,6 +218,10 @@ namespace beep_for_fun
 
         void ComboBox1_SelectedIndexChanged(object sender, EventArgs e)
         {
+            if (ComboBox1.SelectedIndex < 0)
+            {
+                return;
+            }
             Console.Beep(10000, 1);
             Button1.Text = "Retry!";
             if ((wert == (ComboBox1.SelectedIndex + 1)))

@@ -79,6 +79,18 @@ namespace beep_for_fun.Tests
         }
 
         [Fact]
+        public void ARetryJudgesTheSameChoiceAsLastRoundAgain()
+        {
+            form.Button1.PerformClick();
+            form.ComboBox1.SelectedIndex = 0;
+            form.Button1.PerformClick();
+            form.ComboBox1.SelectedIndex = 0;
+
+            Assert.Equal(form.ComboBox1.Items[Played - 1] + (Played == 1 ? " stimmt!" : " wärs gewesen"), form.Label2.Text);
+            AssertReadyForRetry();
+        }
+
+        [Fact]
         public void EachAnimationTickMovesTheStartTextToTheNextAlignment()
         {
             MethodInfo tick = typeof(Form1).GetMethod("startbuttonani_Tick", BindingFlags.NonPublic | BindingFlags.Instance);
