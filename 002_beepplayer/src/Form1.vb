@@ -33,8 +33,9 @@ Public Class Form1
         Dim inhalt As String
         inhalt = My.Computer.FileSystem.ReadAllText(openbep.FileName)
         ' Each note is three semicolon-terminated integers: pitch in Hz, beep length in ms, then
-        ' pause in ms. For "440;500;100;" it beeps at 440 Hz for 500 ms, then waits 100 ms.
-        Do
+        ' pause in ms. For "440;500;100;" it beeps at 440 Hz for 500 ms, then waits 100 ms. An empty
+        ' file, or a line break after the last note, holds no further note.
+        Do While inhalt.Trim() <> ""
             Dim str As Integer
             str = InStr(inhalt, ";")
             hz = Mid(inhalt, 1, str - 1)
@@ -49,7 +50,7 @@ Public Class Form1
             inhalt = Mid(inhalt, str + 1, Len(inhalt) - str)
             Console.Beep(hz, sec)
             System.Threading.Thread.Sleep(bpm)
-        Loop While inhalt <> ""
+        Loop
         rdy = True
         System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
         Button3.Text = "PLAY"

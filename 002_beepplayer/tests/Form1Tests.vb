@@ -63,6 +63,14 @@ Public Class Form1Tests
         Assert.Equal("PLAY", form.Button3.Text)
     End Sub
 
+    <Fact>
+    Public Sub AnEmptyFileOrALineBreakAfterTheLastToneEndsPlayback()
+        Open("")
+        form.playsub()
+        File.WriteAllText(bep, "440;10;10;" & vbCrLf)
+        form.playsub()
+    End Sub
+
     Private Const FourTones As String = "440;10;400;494;10;400;523;10;400;587;10;400;"
 
     <Fact>
