@@ -52,9 +52,12 @@ Public Class Form1
             System.Threading.Thread.Sleep(bpm)
         Loop
         rdy = True
-        System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
-        Button3.Text = "PLAY"
-        n = True
+        ' Handed to the window's thread, which owns the button: a PAUSE that it takes first still
+        ' finds this thread alive.
+        Invoke(Sub()
+                   Button3.Text = "PLAY"
+                   n = True
+               End Sub)
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click

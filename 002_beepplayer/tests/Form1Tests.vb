@@ -33,9 +33,12 @@ Public Class Form1Tests
         End Get
     End Property
 
-    ''' <summary>Waits until the playing thread has ended and returns how long that took.</summary>
+    ''' <summary>Waits, taking the window's messages, until the playing thread has ended and returns how long that took.</summary>
     Private Function WaitForEnd(started As Stopwatch) As Long
-        Assert.True(Playing.Join(5000))
+        Assert.True(SpinWait.SpinUntil(Function()
+                                           Application.DoEvents()
+                                           Return Not Playing.IsAlive
+                                       End Function, 5000))
         Return started.ElapsedMilliseconds
     End Function
 
@@ -55,12 +58,15 @@ Public Class Form1Tests
     <Fact>
     Public Sub PlayBeepsEachToneAndWaitsItsPause()
         Open("440;500;100;262;250;200;")
+        Dim changedOn As New List(Of Thread)
+        AddHandler form.Button3.TextChanged, Sub() changedOn.Add(Thread.CurrentThread)
         Dim watch = Stopwatch.StartNew()
         form.Button3.PerformClick()
 
         Assert.Equal("PAUSE", form.Button3.Text)
         Assert.InRange(WaitForEnd(watch), 300, 3000)
         Assert.Equal("PLAY", form.Button3.Text)
+        Assert.Equal({Thread.CurrentThread, Thread.CurrentThread}, changedOn)
     End Sub
 
     <Fact>
