@@ -74,6 +74,8 @@ Public Class Form1
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If rdy = False Then
             Try
+                ' Abort does not end a paused, suspended thread.
+                If BeepThread.ThreadState And (System.Threading.ThreadState.Suspended Or System.Threading.ThreadState.SuspendRequested) Then BeepThread.Resume()
                 BeepThread.Abort()
                 BeepThread.Suspend()
             Catch
