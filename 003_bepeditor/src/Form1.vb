@@ -25,6 +25,9 @@ Public Class Form1
         Button3.Enabled = True
         Button3.Select()
         Button2.Enabled = False
+        ' A new or opened project would empty ListBox2 while it is played.
+        NeuToolStripMenuItem.Enabled = False
+        LadenToolStripMenuItem.Enabled = False
         Dim dauer As Integer = 0
         Dim herzzahl As Integer = 0
         Dim pause As Integer = 0
@@ -37,7 +40,9 @@ Public Class Form1
         ListBox2.Visible = True
         ListBox1.Visible = False
         Application.DoEvents()
-        For Each i In ListBox1.Items
+        ' A copy of the list is played, so an entry added, deleted or changed meanwhile changes only
+        ' the project.
+        For Each i In ListBox1.Items.Cast(Of Object)().ToArray()
             ListBox2.SelectedIndex = durchlauf
             ' Items have the form "Herzzahl: 440  Dauer: 250  Pause: 125". The frequency starts at
             ' character 11 and ends before "  Dauer:" at 14, so its length is 3. The duration
@@ -66,6 +71,8 @@ Public Class Form1
         ' below is the only sign of a cancel.
         abbrechen = False
         Button2.Enabled = True
+        NeuToolStripMenuItem.Enabled = True
+        LadenToolStripMenuItem.Enabled = True
         Button2.Select()
         Button3.Enabled = False
         ListBox1.Visible = True

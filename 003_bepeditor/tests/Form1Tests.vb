@@ -109,12 +109,17 @@ Public Class Form1Tests
         Dim watch As New Timer With {.Interval = 20}
         AddHandler watch.Tick, Sub()
                                    If form.ListBox2.SelectedIndex >= 0 AndAlso Not highlighted.Contains(form.ListBox2.SelectedIndex) Then highlighted.Add(form.ListBox2.SelectedIndex)
+                                   If highlighted.Count = 1 AndAlso Entries().Length = 3 Then
+                                       form.hinzu.PerformClick()
+                                       form.NeuToolStripMenuItem.PerformClick()
+                                   End If
                                End Sub
         watch.Start()
         form.Button2.PerformClick()
         watch.Stop()
 
         Assert.Equal({0, 1, 2}, highlighted)
+        Assert.Equal(4, Entries().Length)
         Assert.Equal("*Fertig abgespielt*", form.ToolStripStatusLabel2.Text)
         Assert.True(form.ListBox1.Visible)
         Assert.True(form.Button2.Enabled)
