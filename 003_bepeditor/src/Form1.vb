@@ -348,6 +348,9 @@ Public Class Form1
         'neu
         ListBox1.Items.Clear()
         ListBox2.Items.Clear()
+        ' No entry is left to change.
+        andern.Enabled = False
+        hinzu.Enabled = True
     End Sub
 
 
@@ -361,6 +364,8 @@ Public Class Form1
             MsgBox("Abgebrochen!")
             Exit Sub
         End Try
+        ' The opened project takes the place of the one in the editor.
+        NeuToolStripMenuItem_Click(sender, e)
 REPEAT:
         ' The saved file ends with a semicolon, so text becomes empty after the last entry and the
         ' loop stops.

@@ -173,12 +173,16 @@ Public Class Form1Tests
         form.SpeichernToolStripMenuItem.PerformClick()
         Assert.Equal("Herzzahl: 440  Dauer: 250  Pause: 125;Herzzahl: 494  Dauer: 500  Pause: 250;", File.ReadAllText(project))
 
+        form.ListBox1.SelectedIndex = 0
         form.NeuToolStripMenuItem.PerformClick()
         Assert.Empty(Entries())
+        Assert.True(form.hinzu.Enabled)
 
-        answers = New DialogAnswers(project)
-        form.LadenToolStripMenuItem.PerformClick()
-        Assert.Equal({"Herzzahl: 440  Dauer: 250  Pause: 125", "Herzzahl: 494  Dauer: 500  Pause: 250"}, Entries())
+        For opened = 1 To 2
+            answers = New DialogAnswers(project)
+            form.LadenToolStripMenuItem.PerformClick()
+            Assert.Equal({"Herzzahl: 440  Dauer: 250  Pause: 125", "Herzzahl: 494  Dauer: 500  Pause: 250"}, Entries())
+        Next
     End Sub
 
     <Fact>
