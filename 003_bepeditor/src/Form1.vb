@@ -368,8 +368,9 @@ Public Class Form1
         NeuToolStripMenuItem_Click(sender, e)
 REPEAT:
         ' The saved file ends with a semicolon, so text becomes empty after the last entry and the
-        ' loop stops.
+        ' loop stops. Text with no semicolon, as an empty project, holds no further entry.
         Dim position As Integer = InStr(text, ";")  'ermittlung Position des nächsten "semi-colons"
+        If position = 0 Then Exit Sub
         ListBox1.Items.Add(Mid(text, 1, position - 1))
         text = Mid(text, position + 1, Len(text) - position)
         If text <> "" Then
