@@ -55,14 +55,20 @@ namespace beep_for_fun.Tests
         }
 
         [Fact]
-        public void GuessingThePlayedNoteIsRight()
+        public void GuessingThePlayedNoteIsRight_ARetryJudgesTheSameChoiceAgain()
         {
             form.Button1.PerformClick();
-            form.ComboBox1.SelectedIndex = Played - 1;
+            int chosen = Played - 1;
+            form.ComboBox1.SelectedIndex = chosen;
 
             Assert.Equal("RICHTIG!", form.Label1.Text);
             Assert.Equal(Color.Green, form.Label1.ForeColor);
             Assert.Equal(form.ComboBox1.Items[Played - 1] + " stimmt!", form.Label2.Text);
+            AssertReadyForRetry();
+
+            form.Button1.PerformClick();
+            form.ComboBox1.SelectedIndex = chosen;
+            Assert.Equal(form.ComboBox1.Items[Played - 1] + (Played - 1 == chosen ? " stimmt!" : " wärs gewesen"), form.Label2.Text);
             AssertReadyForRetry();
         }
 
@@ -75,18 +81,6 @@ namespace beep_for_fun.Tests
             Assert.Equal("FALSCH!", form.Label1.Text);
             Assert.Equal(Color.Red, form.Label1.ForeColor);
             Assert.Equal(form.ComboBox1.Items[Played - 1] + " wärs gewesen", form.Label2.Text);
-            AssertReadyForRetry();
-        }
-
-        [Fact]
-        public void ARetryJudgesTheSameChoiceAsLastRoundAgain()
-        {
-            form.Button1.PerformClick();
-            form.ComboBox1.SelectedIndex = 0;
-            form.Button1.PerformClick();
-            form.ComboBox1.SelectedIndex = 0;
-
-            Assert.Equal(form.ComboBox1.Items[Played - 1] + (Played == 1 ? " stimmt!" : " wärs gewesen"), form.Label2.Text);
             AssertReadyForRetry();
         }
 
