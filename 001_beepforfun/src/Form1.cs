@@ -148,15 +148,15 @@ namespace beep_for_fun
 
         void startbuttonani_Tick(object sender, EventArgs e)
         {
-            if ((Button1.TextAlign == ContentAlignment.BottomRight))
+            if (Button1.TextAlign == ContentAlignment.BottomRight)
             {
                 Button1.TextAlign = ContentAlignment.TopLeft;
             }
-            else if ((Button1.TextAlign == ContentAlignment.TopRight))
+            else if (Button1.TextAlign == ContentAlignment.TopRight)
             {
                 Button1.TextAlign = ContentAlignment.MiddleLeft;
             }
-            else if ((Button1.TextAlign == ContentAlignment.MiddleRight))
+            else if (Button1.TextAlign == ContentAlignment.MiddleRight)
             {
                 Button1.TextAlign = ContentAlignment.BottomLeft;
             }
@@ -176,8 +176,8 @@ namespace beep_for_fun
             ComboBox1.SelectedIndex = -1;
             ComboBox1.Enabled = true;
             startbuttonani.Enabled = false;
-            Microsoft.VisualBasic.VBMath.Randomize();
-            wert = (int)Math.Round(Conversion.Int((long)51 * Microsoft.VisualBasic.VBMath.Rnd() + (long)1));
+            VBMath.Randomize();
+            wert = (int)Conversion.Int(51 * VBMath.Rnd() + 1);
             var musicthread = new Thread(playsub);
             musicthread.Start();
         }
@@ -224,17 +224,17 @@ namespace beep_for_fun
             }
             Console.Beep(10000, 1);
             Button1.Text = "Retry!";
-            if ((wert == (ComboBox1.SelectedIndex + 1)))
+            if (wert == ComboBox1.SelectedIndex + 1)
             {
                 Label1.ForeColor = Color.Green;
                 Label1.Text = "RICHTIG!";
-                Label2.Text = Conversions.ToString(ComboBox1.Items[(wert - 1)] + " stimmt!");
+                Label2.Text = ComboBox1.Items[wert - 1] + " stimmt!";
             }
             else
             {
                 Label1.ForeColor = Color.Red;
                 Label1.Text = "FALSCH!";
-                Label2.Text = Conversions.ToString(ComboBox1.Items[(wert - 1)] + " wärs gewesen");
+                Label2.Text = ComboBox1.Items[wert - 1] + " wärs gewesen";
             }
             Button1.Enabled = true;
             startbuttonani.Enabled = true;
