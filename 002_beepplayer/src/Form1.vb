@@ -3,17 +3,17 @@ Public Class Form1
     ''' <summary>
     ''' True when no paused thread exists, so PLAY starts a new thread instead of resuming one.
     ''' </summary>
-    Dim n As Boolean = True
+    Dim neuStarten As Boolean = True
     Dim rdy As Boolean
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If Button3.Text = "PLAY" Then
-            If n Then
+            If neuStarten Then
                 BeepThread = New System.Threading.Thread(AddressOf playsub)
                 ' A background thread does not keep the process alive after the form closes.
                 BeepThread.IsBackground = True
                 BeepThread.Start()
-            ElseIf n = False Then
+            ElseIf neuStarten = False Then
                 If rdy Then
                 Else
                     BeepThread.Resume()
@@ -21,7 +21,7 @@ Public Class Form1
             End If
             Button3.Text = "PAUSE"
         ElseIf Button3.Text = "PAUSE" Then
-            n = False
+            neuStarten = False
             BeepThread.Suspend()
             Button3.Text = "PLAY"
         End If
@@ -29,34 +29,34 @@ Public Class Form1
 
     Public Sub playsub()
         rdy = False
-        Dim hz, sec, bpm As Integer
+        Dim hz, dauer, pause As Integer
         Dim inhalt As String
         inhalt = My.Computer.FileSystem.ReadAllText(openbep.FileName)
         ' Each note is three semicolon-terminated integers: pitch in Hz, beep length in ms, then
         ' pause in ms. For "440;500;100;" it beeps at 440 Hz for 500 ms, then waits 100 ms. An empty
         ' file, or a line break after the last note, holds no further note.
         Do While inhalt.Trim() <> ""
-            Dim str As Integer
-            str = InStr(inhalt, ";")
-            hz = Mid(inhalt, 1, str - 1)
-            ' Keeps the text after the semicolon. With "440;500;", str is 4, so Mid takes 4
+            Dim position As Integer
+            position = InStr(inhalt, ";")
+            hz = Mid(inhalt, 1, position - 1)
+            ' Keeps the text after the semicolon. With "440;500;", position is 4, so Mid takes 4
             ' characters from position 5, giving "500;".
-            inhalt = Mid(inhalt, str + 1, Len(inhalt) - str)
-            str = InStr(inhalt, ";")
-            sec = Mid(inhalt, 1, str - 1)
-            inhalt = Mid(inhalt, str + 1, Len(inhalt) - str)
-            str = InStr(inhalt, ";")
-            bpm = Mid(inhalt, 1, str - 1)
-            inhalt = Mid(inhalt, str + 1, Len(inhalt) - str)
-            Console.Beep(hz, sec)
-            System.Threading.Thread.Sleep(bpm)
+            inhalt = Mid(inhalt, position + 1, Len(inhalt) - position)
+            position = InStr(inhalt, ";")
+            dauer = Mid(inhalt, 1, position - 1)
+            inhalt = Mid(inhalt, position + 1, Len(inhalt) - position)
+            position = InStr(inhalt, ";")
+            pause = Mid(inhalt, 1, position - 1)
+            inhalt = Mid(inhalt, position + 1, Len(inhalt) - position)
+            Console.Beep(hz, dauer)
+            System.Threading.Thread.Sleep(pause)
         Loop
         rdy = True
         ' Handed to the window's thread, which owns the button: a PAUSE that it takes first still
         ' finds this thread alive.
         Invoke(Sub()
                    Button3.Text = "PLAY"
-                   n = True
+                   neuStarten = True
                End Sub)
     End Sub
 
@@ -80,7 +80,7 @@ Public Class Form1
                 BeepThread.Suspend()
             Catch
             End Try
-            n = True
+            neuStarten = True
             System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
             Button3.Text = "PLAY"
             rdy = True
