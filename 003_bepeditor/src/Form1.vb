@@ -12,7 +12,7 @@ Public Class Form1
     ''' The entry text is the only storage of a tone. Playing, selecting and the .bep export parse
     ''' it back by these labels and double spaces, so the format must stay identical everywhere.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hinzu.Click
+    Private Sub hinzu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hinzu.Click
         'schreibt alle dateien zusammen und fügt sie der liste hinzu
         ListBox1.Items.Add("Herzzahl: " & h.Value & "  Dauer: " & d.Value & "  Pause: " & p.Value)
         ' Playing needs at least one entry.
@@ -105,7 +105,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         'löschen
         ListBox1.Items.Remove(ListBox1.SelectedItem)
         ListBox1.ClearSelected()
@@ -190,7 +190,7 @@ Public Class Form1
         ToolStripStatusLabel2.Text = "*Editorstart erfolgreich*"
     End Sub
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles andern.Click
+    Private Sub andern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles andern.Click
         'ändern der selektierten note
         Dim durchlauf As Integer = 0
         ListBox1.Items.Insert(ListBox1.SelectedIndex + 1, "Herzzahl: " & h.Value & "  Dauer: " & d.Value & "  Pause: " & p.Value)
@@ -240,7 +240,7 @@ Public Class Form1
         ToolStripStatusLabel2.Text = "*Abspielen wird abgebrochen...*"
     End Sub
 
-    Private Sub TabPage3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage3.Enter
+    Private Sub TabPage3_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPage3.Enter
         'beim betreten von tab-page 3 wird das aktuelle datum eingesetzt
         datum.Text = Date.Now
     End Sub
@@ -260,7 +260,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bpm.ValueChanged
+    Private Sub bpm_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bpm.ValueChanged
         'werte für noten-länge ebrechnen
         Dim smin As Single = bpm.Value / 60
         ganze.Value = 1000 / smin
