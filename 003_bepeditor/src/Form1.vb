@@ -219,16 +219,13 @@ Public Class Form1
             If i = ausgabeNote Then
                 If ausgabeOktave = "1" Then
                     ' 1. oktave
-                    Dim text As Integer = noten(durchlauf - 1)
-                    h.Value = text
+                    h.Value = CInt(noten(durchlauf - 1))
                 ElseIf ausgabeOktave = "2" Then
                     ' 2. oktave
-                    Dim text As Integer = noten(durchlauf - 1) * 2
-                    h.Value = text
+                    h.Value = CInt(noten(durchlauf - 1) * 2)
                 ElseIf ausgabeOktave = "3" Then
                     ' 3. oktave
-                    Dim text As Integer = noten(durchlauf - 1) * 2 * 2
-                    h.Value = text
+                    h.Value = CInt(noten(durchlauf - 1) * 2 * 2)
                 End If
             End If
         Next
@@ -273,8 +270,7 @@ Public Class Form1
     Private Sub ganze_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ganze.ValueChanged
         ' This inverts the bpm handler, and the two update each other until the values stop
         ' changing. Typing 700 gives 86 bpm, which sets ganze to about 697.67.
-        Dim bpm_out As Integer = (1000 / ganze.Value) * 60
-        bpm.Value = bpm_out
+        bpm.Value = CInt((1000 / ganze.Value) * 60)
     End Sub
 
     Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
