@@ -94,7 +94,7 @@ Public Class Form1
         hinzu.Enabled = True
     End Sub
 
-    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedValueChanged
+    Private Sub ListBox1_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedValueChanged
         'listbox selected index changed
         If ListBox1.SelectedItem <> "" Then
             h.Value = Mid(ListBox1.SelectedItem, 11, InStr(ListBox1.SelectedItem, "  Dauer:") - 11)  'herzzahl daten auslesen
